@@ -1,0 +1,52 @@
+Partial Class Histogram
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Spectrum_sun As System.Windows.Forms.CheckBox
+    Friend WithEvents Spectrum_Archive As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Bt_Spectrum_Test_sun As System.Windows.Forms.Button
+    Friend WithEvents Bt_Spectrum_Test_old As System.Windows.Forms.Button
+    Friend WithEvents GB_Archive_FTP As System.Windows.Forms.GroupBox
+    Friend WithEvents Archive_Generate_FTP_File_Histo As System.Windows.Forms.Button
+    Friend WithEvents Archive_Generate_blank As System.Windows.Forms.CheckBox
+    Friend WithEvents Archive_FTP_onoff As System.Windows.Forms.CheckBox
+    Friend WithEvents Bt_FTP_Archive_now As System.Windows.Forms.Button
+    Friend WithEvents BT_ftp_janvier As System.Windows.Forms.Button
+    Friend WithEvents BT_ftp_decembre As System.Windows.Forms.Button
+    Friend WithEvents BT_ftp_novembre As System.Windows.Forms.Button
+    Friend WithEvents BT_ftp_mai As System.Windows.Forms.Button
+    Friend WithEvents BT_ftp_juin As System.Windows.Forms.Button
+    Friend WithEvents BT_ftp_aout As System.Windows.Forms.Button
+    Friend WithEvents BT_ftp_juillet As System.Windows.Forms.Button
+    Friend WithEvents BT_ftp_septembre As System.Windows.Forms.Button
+    Friend WithEvents BT_ftp_octobre As System.Windows.Forms.Button
+    Friend WithEvents BT_ftp_avril As System.Windows.Forms.Button
+    Friend WithEvents BT_ftp_mars As System.Windows.Forms.Button
+    Friend WithEvents BT_ftp_fevrier As System.Windows.Forms.Button
+    Friend WithEvents Archive_ftp_file_with_spectrogram As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents bt_save_setup3 As System.Windows.Forms.Button
+    Friend WithEvents Alarm_10min0 As System.Windows.Forms.CheckBox
+    Friend WithEvents Timer_AL_10min As System.Windows.Forms.Timer
+    Friend WithEvents Alarm_10min0_File As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents bt_save_setup4 As System.Windows.Forms.Button
+    Friend WithEvents Alarm1_value As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Alarm2_enable As System.Windows.Forms.CheckBox
+    Friend WithEvents Alarm4_enable As System.Windows.Forms.CheckBox
+    Friend WithEvents Alarm3_enable As System.Windows.Forms.CheckBox
+    Friend WithEvents Alarm1_enable As System.Windows.Forms.CheckBox
+    Friend WithEvents IP_range1 As System.Windows.Forms.TextBox
+    Friend WithEvents IP_range2 As System.Windows.Forms.TextBox
+    Friend WithEvents IP_range3 As System.Windows.Forms.TextBox
+    Friend WithEvents Check_IP As System.Windows.Forms.Button
+    Friend WithEvents IP_range4 As System.Windows.Forms.TextBox
+    Friend WithEvents Alarm4_value As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Alarm3_value As System.Windows.Forms.NumericUpDown
+End Class
