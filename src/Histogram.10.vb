@@ -17,9 +17,9 @@ Partial Public Class Histogram
             If Save_Archive_year.Checked = True Then
                 ' Mid is 1-based; names shorter than 8 characters give fewer characters without
                 ' error.
-                picture8.Save(path_archive & "\" & Mid(File_name.Text, 1, 8) & "_his.png", System.Drawing.Imaging.ImageFormat.Png)
+                picture8.Save(path_archive & IO.Path.DirectorySeparatorChar & Mid(File_name.Text, 1, 8) & "_his.png", System.Drawing.Imaging.ImageFormat.Png)
             Else
-                picture8.Save(path_archive & "\" & Mid(File_name.Text, 5, 4) & "_his.png", System.Drawing.Imaging.ImageFormat.Png)
+                picture8.Save(path_archive & IO.Path.DirectorySeparatorChar & Mid(File_name.Text, 5, 4) & "_his.png", System.Drawing.Imaging.ImageFormat.Png)
             End If
         End If
         'Save picture for screen saver

@@ -268,9 +268,9 @@ Partial Public Class Histogram
             ' With the year option, the archive name uses the first eight characters of File_name.
             ' Otherwise it uses four characters starting at position 5.
             If Save_Archive_year.Checked Then
-                picture8.Save(path_archive + "\" + Mid(File_name.Text, 1, 8) + "_his.png", ImageFormat.Png)
+                picture8.Save(path_archive + IO.Path.DirectorySeparatorChar + Mid(File_name.Text, 1, 8) + "_his.png", ImageFormat.Png)
             Else
-                picture8.Save(path_archive + "\" + Mid(File_name.Text, 5, 4) + "_his.png", ImageFormat.Png)
+                picture8.Save(path_archive + IO.Path.DirectorySeparatorChar + Mid(File_name.Text, 5, 4) + "_his.png", ImageFormat.Png)
             End If
         End If
 

@@ -269,15 +269,15 @@ Partial Public Class Histogram
         save_setup_enable()
     End Sub
 
-    Private Sub Alarm_batch_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Alarm_batch_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Alarm_batch.CheckedChanged
         save_setup_enable()
     End Sub
 
-    Private Sub Alarm_10min0_reboot_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Alarm_10min0_reboot_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Alarm_10min0_reboot.CheckedChanged
         save_setup_enable()
     End Sub
 
-    Private Sub Keyboard_Bl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Keyboard_Bl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Keyboard_Bl.Click
         save_setup_enable()
     End Sub
 
@@ -346,11 +346,11 @@ Partial Public Class Histogram
                     date_archive = Year_of_file & date_archive
                 End If
                 If Not CBool(My.Computer.FileSystem.FileExists(path_archive & "\" & date_archive & "_his.png").ToString) Then
-                    picture8.Save(path_archive & "\" & date_archive & "_his.png", Imaging.ImageFormat.Png)
+                    picture8.Save(path_archive & IO.Path.DirectorySeparatorChar & date_archive & "_his.png", Imaging.ImageFormat.Png)
                 End If
                 If Archive_ftp_file_with_spectrogram.Checked = True Then
                     If Not CBool(My.Computer.FileSystem.FileExists(path_archive & "\" & date_archive & "_spe.png").ToString) Then
-                        picture8.Save(path_archive & "\" & date_archive & "_spe.png", Imaging.ImageFormat.Png)
+                        picture8.Save(path_archive & IO.Path.DirectorySeparatorChar & date_archive & "_spe.png", Imaging.ImageFormat.Png)
                     End If
                 End If
             Next
@@ -544,7 +544,7 @@ Partial Public Class Histogram
         End If
     End Sub
 
-    Private Sub Timer_AL_quantity_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer_AL_quantity_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_AL_quantity.Tick
         If Keyboard_Bl.Checked = True Then
             ' Toggling Caps Lock also changes the typing case for the user until the next tick.
             keybd_event(Keys.CapsLock, 0, KEYEVENTF_EXTENDEDKEY, 0)
@@ -552,7 +552,7 @@ Partial Public Class Histogram
         End If
     End Sub
 
-    Private Sub Timer_AL_danger_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer_AL_danger_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_AL_danger.Tick
         If Keyboard_Bl.Checked = True Then
             keybd_event(Keys.CapsLock, 0, KEYEVENTF_EXTENDEDKEY, 0)
             keybd_event(Keys.CapsLock, 0, KEYEVENTF_EXTENDEDKEY Or KEYEVENTF_KEYUP, 0)

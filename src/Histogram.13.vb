@@ -6,7 +6,7 @@ Partial Public Class Histogram
     ''' <summary>
     ''' Saves first, then lets the threshold box be edited only while its checkbox is ticked.
     ''' </summary>
-    Private Sub danger1_enable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub danger1_enable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles danger1_enable.CheckedChanged
         save_setup_enable()
         If danger1_enable.Checked = True Then
             danger1_value.Enabled = True
@@ -15,7 +15,7 @@ Partial Public Class Histogram
             danger1_value.Enabled = False
         End If
     End Sub
-    Private Sub danger2_enable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub danger2_enable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles danger2_enable.CheckedChanged
         save_setup_enable()
         If danger2_enable.Checked = True Then
             danger2_value.Enabled = True
@@ -24,7 +24,7 @@ Partial Public Class Histogram
             danger2_value.Enabled = False
         End If
     End Sub
-    Private Sub danger3_enable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub danger3_enable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles danger3_enable.CheckedChanged
         save_setup_enable()
         If danger3_enable.Checked = True Then
             danger3_value.Enabled = True
@@ -33,7 +33,7 @@ Partial Public Class Histogram
             danger3_value.Enabled = False
         End If
     End Sub
-    Private Sub danger4_enable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub danger4_enable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles danger4_enable.CheckedChanged
         save_setup_enable()
         If danger4_enable.Checked = True Then
             danger4_value.Enabled = True
@@ -78,7 +78,7 @@ Partial Public Class Histogram
             Alarm4_value.Enabled = False
         End If
     End Sub
-    Private Sub danger1_value_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub danger1_value_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles danger1_value.ValueChanged
         ' The danger thresholds keep a strictly ascending order with a gap of at least 1. All
         ' clamping and saving is skipped while alarme_value_controle is False.
         If alarme_value_controle = True Then
@@ -88,7 +88,7 @@ Partial Public Class Histogram
             save_setup_enable()
         End If
     End Sub
-    Private Sub danger2_value_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub danger2_value_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles danger2_value.ValueChanged
         If alarme_value_controle = True Then
             If danger2_value.Value >= danger3_value.Value Then
                 danger2_value.Value = danger3_value.Value - 1
@@ -99,7 +99,7 @@ Partial Public Class Histogram
             save_setup_enable()
         End If
     End Sub
-    Private Sub danger3_value_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub danger3_value_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles danger3_value.ValueChanged
         If alarme_value_controle = True Then
             If danger3_value.Value >= danger4_value.Value Then
                 danger3_value.Value = danger4_value.Value - 1
@@ -110,7 +110,7 @@ Partial Public Class Histogram
             save_setup_enable()
         End If
     End Sub
-    Private Sub danger4_value_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub danger4_value_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles danger4_value.ValueChanged
         If alarme_value_controle = True Then
             If danger4_value.Value <= danger3_value.Value Then
                 danger4_value.Value = danger3_value.Value + 1
@@ -130,7 +130,7 @@ Partial Public Class Histogram
             save_setup_enable()
         End If
     End Sub
-    Private Sub Alarm2_value_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Alarm2_value_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Alarm2_value.ValueChanged
         If alarme_value_controle = True Then
             If Alarm2_value.Value >= Alarm3_value.Value Then
                 Alarm2_value.Value = Alarm3_value.Value - 50
@@ -270,30 +270,6 @@ Partial Public Class Histogram
     '-------------------------------------------------------
     '-------------------------------------------------------
     '-------------------------------------------------------  IP_ask
-    Private Declare Function InternetOpen Lib "wininet" _
-        Alias "InternetOpenA" ( _
-        ByVal sAgent As String, _
-        ByVal lAccessType As Integer, _
-        ByVal sProxyName As String, _
-        ByVal sProxyBypass As String, _
-        ByVal lFlags As Integer) As Integer
-    '
-    Private Declare Function InternetCloseHandle Lib "wininet" ( _
-         ByVal hInet As Integer) _
-         As Short
-    Private Declare Function InternetReadFile Lib "wininet" ( _
-         ByVal hFile As Integer, _
-         ByVal sBuffer As String, _
-         ByVal lNumBytesToRead As Integer, _
-         ByRef lNumberOfBytesRead As Integer) As Short
-
-    Private Declare Function InternetOpenUrl Lib "wininet" _
-        Alias "InternetOpenUrlA" (ByVal hInternetSession As Integer, _
-        ByVal lpszUrl As String, ByVal lpszHeaders As String, _
-        ByVal dwHeadersLength As Integer, _
-        ByVal dwFlags As Integer, _
-        ByVal dwContext As Integer) As Integer
-
     Public Sub IP_ask(ByRef ipactual As String)
         Dim hInternet, hSession, lReturn, longrc, lPos, lPos2 As Integer
         Dim buffer As String

@@ -1891,7 +1891,6 @@ Partial Public Class Histogram
         Me.TabPage1.Controls.Add(Me.flag_File_LR)
         Me.TabPage1.Controls.Add(Me.Data_ok)
         Me.TabPage1.ForeColor = System.Drawing.Color.Black
-        Me.TabPage1.ImageKey = "(aucun)"
         Me.TabPage1.Location = New System.Drawing.Point(4, 22)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)

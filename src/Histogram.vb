@@ -276,12 +276,14 @@ Partial Public Class Histogram
     ''' <summary>
     ''' Returns a session handle, or 0 on failure. Every nonzero handle must later go to
     ''' InternetCloseHandle exactly once. The Declare has no Unicode or Auto, so Strings are passed
-    ''' as ANSI text, matching the A entry point.
+    ''' as ANSI text, matching the A entry point. The text passed in is marked LPStr: a VB Declare
+    ''' otherwise passes a ByVal String by reference so that the DLL may write into it, and Mono
+    ''' cannot pass vbNullString that way.
     ''' </summary>
     Private Declare Function InternetOpen Lib "wininet" Alias "InternetOpenA" ( _
-       ByVal sAgent As String, _
+       <MarshalAs(UnmanagedType.LPStr)> ByVal sAgent As String, _
        ByVal lAccessType As Integer, _
-       ByVal sProxyName As String, ByVal sProxyBypass As String, _
+       <MarshalAs(UnmanagedType.LPStr)> ByVal sProxyName As String, <MarshalAs(UnmanagedType.LPStr)> ByVal sProxyBypass As String, _
        ByVal lFlags As Integer) As Integer
     ''' <summary>
     ''' Close the handle from InternetOpenUrl before the session handle from InternetOpen. Handles
@@ -300,7 +302,7 @@ Partial Public Class Histogram
     ''' </summary>
     Private Declare Function InternetOpenUrl Lib "wininet" Alias "InternetOpenUrlA" ( _
        ByVal hInternetSession As Integer, _
-       ByVal lpszUrl As String, ByVal lpszHeaders As String, _
+       <MarshalAs(UnmanagedType.LPStr)> ByVal lpszUrl As String, <MarshalAs(UnmanagedType.LPStr)> ByVal lpszHeaders As String, _
        ByVal dwHeadersLength As Integer, ByVal dwFlags As Integer, _
        ByVal dwContext As Integer) As Integer
 
