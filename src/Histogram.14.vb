@@ -139,6 +139,8 @@ Partial Public Class Histogram
     ''' File_name holds the day in its first 8 characters and the .his name from character 19.
     ''' </summary>
     Sub check_file_exist()
+        ' The designer's date comes before the start has sized the arrays.
+        If suite Is Nothing Then Exit Sub
         calendrier = Date_selection.Value
         bt_reset_action()
         Dim day_name As String = calendrier.ToString("yyyyMMdd")

@@ -10,7 +10,7 @@ Partial Public Class Histogram
 
         End If
     End Sub
-    Private Sub Date_selection_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Date_selection.TextChanged
+    Private Sub Date_selection_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Date_selection.TextChanged, Date_selection.ValueChanged
         'date change
         If calendrier <> Date_selection.Value Then
 

@@ -3,7 +3,8 @@
  * Linux. WindowsApplication1.exe.config maps each DLL name onto this library (dllmap).
  *
  *   kernel32 GetShortPathNameW  this file system has no short names: the existing path comes back
- *                               as it came (a Windows "\" is read as "/" to find the file).
+ *                               as it came (a Windows "\" is read as "/" to find the file); 0 when
+ *                               it does not exist, the size needed when the buffer is short.
  *   user32   keybd_event, GetKeyState
  *                               a keyboard kept in memory: a key-down then key-up of a lock key
  *                               flips its toggle; GetKeyState gives the toggle in the low bit and
@@ -26,24 +27,24 @@
 
 /* ---------------------------------------------------------------- kernel32 */
 
-int GetShortPathNameW(const uint16_t *long_path, uint16_t *short_path, int cch)
+/* Mono hands a VB Declare's ByVal String over as UTF-8 text, even in a Unicode Declare; the
+ * StringBuilder is UTF-16. */
+int GetShortPathNameW(const char *long_path, uint16_t *short_path, int cch)
 {
     char plain[4096];
-    int len = 0;
+    int len, i;
     struct stat st;
 
-    if (long_path == NULL)
+    if (long_path == NULL || (len = (int)strlen(long_path)) >= (int)sizeof(plain))
         return 0;
-    while (long_path[len] != 0 && len < (int)sizeof(plain) - 1) {
-        plain[len] = long_path[len] == '\\' ? '/' : (char)long_path[len];
-        len++;
-    }
-    plain[len] = 0;
+    for (i = 0; i <= len; i++)
+        plain[i] = long_path[i] == '\\' ? '/' : long_path[i];
     if (stat(plain, &st) != 0)
         return 0;
     if (short_path == NULL || cch < len + 1)
         return len + 1;
-    memcpy(short_path, long_path, (size_t)(len + 1) * sizeof(uint16_t));
+    for (i = 0; i <= len; i++)
+        short_path[i] = (unsigned char)long_path[i];
     return len;
 }
 
