@@ -68,6 +68,13 @@ Public Module Window
         button.PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' A user's click on a check box: it toggles the box and raises Click.
+    ''' </summary>
+    Public Sub Click_box(ByVal box As CheckBox)
+        GetType(CheckBox).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+    End Sub
+
     Public Sub Tick(ByVal timer As System.Windows.Forms.Timer)
         GetType(System.Windows.Forms.Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(timer, {EventArgs.Empty})
     End Sub
