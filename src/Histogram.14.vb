@@ -44,6 +44,10 @@ Partial Public Class Histogram
         check_file_exist()
         check_new_version()
         alarme_value_controle = True
+        ' The IP is checked at these minutes of each hour when IP_checkHours is on.
+        IP_Check_min30 = "30"
+        IP_Check_min60 = "00"
+        If Shedul_ON_startup.Checked Then schedule_on(True)
     End Sub
 
     ''' <summary>

@@ -62,9 +62,9 @@ Public Class DayTests
                 Assert.Equal("12H", form.LabelC0.Text)
                 form.str_db.Checked = True
                 Assert.Equal("-45", form.V0230.Text)
-                Click_box(form.db_max)
+                Click_on(form.db_max)
                 Assert.Equal("-30", form.V0230.Text)
-                Click_box(form.db_average)
+                Click_on(form.db_average)
                 Assert.Equal("-37.5", form.V0230.Text)
                 Assert.False(form.V0230.Enabled)
                 form.Close()

@@ -69,10 +69,19 @@ Public Module Window
     End Sub
 
     ''' <summary>
-    ''' A user's click on a check box: it toggles the box and raises Click.
+    ''' A user's click on a control that has no PerformClick; a check box toggles.
     ''' </summary>
-    Public Sub Click_box(ByVal box As CheckBox)
-        GetType(CheckBox).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+    Public Sub Click_on(ByVal item As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(item, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' Runs the schedule's work of the minute hh:mm.
+    ''' </summary>
+    Public Sub Minute(ByVal form As Histogram, ByVal hh As Integer, ByVal mm As Integer)
+        GetType(Histogram).GetField("hh", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, hh)
+        GetType(Histogram).GetField("mm", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, mm)
+        form.schedule_work()
     End Sub
 
     Public Sub Tick(ByVal timer As System.Windows.Forms.Timer)
