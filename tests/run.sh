@@ -1,6 +1,6 @@
 #!/bin/bash
-# Builds the program and the tests, maps the Windows DLLs' stand-in, and runs the tests under Mono
-# and Xvfb with a HOME and a working folder of their own.
+# Builds the program and the tests, builds and starts the stand-ins (stubs/), and runs the tests under
+# Mono and Xvfb with a HOME and a working folder of their own.
 set -e
 root=$(cd "$(dirname "$0")/.." && pwd)
 dotnet build "$root/tests/Tests.vbproj" -nologo -v q
@@ -8,9 +8,10 @@ out="$root/tests/bin/Debug/net48"
 bash "$root/stubs/prepare.sh" "$out/WindowsApplication1.exe" "$out/Tests.dll"
 runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 work=$(mktemp -d)
+source "$root/stubs/services.sh" "$work/standins"
 cd "$work"
 set +e
-HOME="$work" MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" "$out/Tests.dll" -noshadow -parallel none -xml "$work/results.xml" "$@"
+HOME="$work" xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" "$out/Tests.dll" -noshadow -parallel none -xml "$work/results.xml" "$@"
 status=$?
 set -e
 python3 - "$work/results.xml" <<'PY'
