@@ -120,7 +120,7 @@ Module StandIns
         Dim ip As String = query("myip")
         For Each line As String In File.ReadAllLines(Path.Combine(folder, "dyndns_accounts.txt"))
             Dim words() As String = line.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
-            If words.Length < 2 OrElse account <> words(0) & ":" & words(1) Then Continue For
+            If line.StartsWith("#") OrElse words.Length < 2 OrElse account <> words(0) & ":" & words(1) Then Continue For
             If host Is Nothing OrElse Not host.Contains(".") Then Return "notfqdn"
             If Array.IndexOf(words, host, 2) < 0 Then Return "nohost"
             If held.ContainsKey(host) AndAlso held(host) = ip Then Return "nochg " & ip

@@ -171,6 +171,46 @@ Public Class StandInTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Todays_picture_carries_the_IP_in_its_bottom_row()
+        Run(Sub()
+                Dim folder As String = New_folder()
+                Write_LR(folder, Today, "00:01:00,-50")
+                Dim form As Histogram = Start()
+                form.IP_checkHours.Checked = True
+                form.IP_histogram.Checked = True
+                form.Timer1.Interval = 100000000 ' the schedule is on, but its minute work stays out of the test
+                Click(form, form.Bt_schedul_active)
+                Load_LR(form, Today)
+                Click(form, form.save_picture)
+                Dim octets As New List(Of Integer)
+                Using picture As New Bitmap("picture8.png")
+                    For k As Integer = 0 To 3
+                        Dim pixel As Color = picture.GetPixel(553 + k, 556)
+                        Assert.Equal(&HA5, CInt(pixel.G))
+                        octets.Add(pixel.R Xor &H5A)
+                    Next
+                End Using
+                Assert.Equal({127, 0, 0, 1}, octets.ToArray())
+                form.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Update_DynDns_opens_the_DynDns_window()
+        Run(Sub()
+                Dim folder As String = New_folder()
+                Dim form As Histogram = Start()
+                form.TabControl1.SelectedTab = form.TabPage5
+                Click_on(form.TabPage5.Controls("Lab_Update_DynDns"))
+                Dim shown As DynDns_Setup = Application.OpenForms.OfType(Of DynDns_Setup)().FirstOrDefault()
+                Assert.NotNull(shown)
+                Assert.Equal("Account", shown.TX_Account.Text)
+                shown.Close()
+                form.Close()
+            End Sub)
+    End Sub
+
     ''' <summary>
     ''' One second of silence, 8 kHz, 8 bits, mono.
     ''' </summary>
