@@ -166,6 +166,7 @@ Partial Public Class Histogram
     ''' kind's record in the max boxes.
     ''' </summary>
     Sub update_display_120day()
+        ' The designer's value comes before the start has sized the arrays.
         If nb_hit_strike_120day Is Nothing Then Exit Sub
         Dim a As Integer = -UpDown_120days.Value
         Dim entry As String
