@@ -117,6 +117,24 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub The_archive_pictures_land_in_the_archive_folder()
+        Run(Sub()
+                Dim folder As String = New_folder()
+                Write_LR(folder, day, "10:00:00,-50")
+                Dim form As Histogram = Start()
+                form.Save_Archive.Checked = True
+                form.Save_Archive_year.Checked = False
+                Load_LR(form, day)
+                Click(form, form.save_picture)
+                Assert.True(File.Exists(Path.Combine(folder, "1210_his.png")))
+                form.Save_Archive_year.Checked = True
+                Click(form, form.bt_save_data)
+                Assert.True(File.Exists(Path.Combine(folder, "20261210_his.png")))
+                form.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Gen_FTP_File_writes_the_twelve_scripts_with_the_archive_folder()
         Run(Sub()
                 Dim folder As String = New_folder()
