@@ -124,10 +124,12 @@ Partial Public Class Histogram
         For Each value As NumericUpDown In setup_values()
             value.Value = CDec(Val(GetSetting("Histogram", setup_section(value), value.Name, value.Value.ToString)))
         Next
-        Location_latitude.Text = GetSetting("Histogram", "Setup", "Location_latitude", "46.204391")
-        Location_longitude.Text = GetSetting("Histogram", "Setup", "Location_longitude", "6.143158")
-        Offset_UT.Text = GetSetting("Histogram", "Setup", "Offset_UT", "1")
-        Bt_schedul_interval.Text = GetSetting("Histogram", "Task", "Bt_schedul_interval", Bt_schedul_interval.Text)
+        Location_latitude.Text = "46.204391"
+        Location_longitude.Text = "6.143158"
+        Offset_UT.Text = "1"
+        For Each item As Control In setup_texts()
+            item.Text = GetSetting("Histogram", setup_section(item), item.Name, item.Text)
+        Next
         path_data = GetSetting("Histogram", "Setup", "path_data", CurDir())
         path_histo = GetSetting("Histogram", "Setup", "path_histo", CurDir())
         path_archive = GetSetting("Histogram", "Setup", "path_archive", CurDir())

@@ -189,7 +189,6 @@ Partial Public Class Histogram
         Dim day As Date = generate_low
         Do While day <= generate_high
             Date_selection.Value = day
-            If calendrier <> Date_selection.Value Then check_file_exist()
             If flag_File_LR.Checked Then
                 bt_Load_Data_action()
             ElseIf flag_file_histo.Checked Then

@@ -58,8 +58,8 @@ Partial Public Class Histogram
     ''' </summary>
     Sub schedule_work()
         If mm Mod Val(Mid(Bt_schedul_interval.Text, 12)) = 0 Then
-            Date_selection.Value = Today
-            check_file_exist()
+            ' Picking today again raises no event, and LR's file may have come since the last look.
+            If Date_selection.Value = Today Then check_file_exist() Else Date_selection.Value = Today
             If flag_File_LR.Checked Then
                 bt_Load_Data_action()
                 save_picture_action()
