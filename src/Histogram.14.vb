@@ -1,5 +1,3 @@
-Imports System.Globalization
-
 Partial Public Class Histogram
     Inherits System.Windows.Forms.Form
 
@@ -30,18 +28,18 @@ Partial Public Class Histogram
         version = Format(My.Application.Info.Version.Major, "00") & "." & Format(My.Application.Info.Version.Minor, "00") & "." & Format(My.Application.Info.Version.Build, "00")
         txt_version2.Text = "Version " & version
         machine_name = My.Computer.Name
-        MyCulture = CultureInfo.CurrentCulture
+        MyCulture = Globalization.CultureInfo.CurrentCulture
         CultureDate = MyCulture.DateTimeFormat.ShortDatePattern
 
         alarme_value_controle = False
         load_setup()
-        Date_selection.Value = Today
 
         last_ip_exist()
         Registry_checkout()
         push_his_txt_exist()
         load_histogram_hit()
-        check_file_exist()
+        ' Picking today runs check_file_exist.
+        Date_selection.Value = Today
         check_new_version()
         alarme_value_controle = True
         ' The IP is checked at these minutes of each hour when IP_checkHours is on.
