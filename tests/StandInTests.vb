@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 ''' <summary>
 ''' The program's jobs that reach the stand-ins of stubs/: the web (IP check, DynDns, new version),
 ''' the FTP server, the mail server, the sound card and the restart.

@@ -1,6 +1,3 @@
-Imports System.Runtime.InteropServices
-Imports System.Text.RegularExpressions
-
 ''' <summary>
 ''' The start, the day picker, the settings, the alarm thresholds, the records, the FTP scripts, the
 ''' keyboard alarm and the IP check without a web server.

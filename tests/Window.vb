@@ -1,8 +1,3 @@
-Imports System.Reflection
-Imports System.Runtime.ExceptionServices
-Imports System.Threading
-Imports Microsoft.Win32
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
