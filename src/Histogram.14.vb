@@ -52,10 +52,14 @@ Partial Public Class Histogram
     ''' Any change of a setting makes the four Save Settings buttons available.
     ''' </summary>
     Sub save_setup_enable()
-        bt_save_setup1.Enabled = True
-        bt_save_setup2.Enabled = True
-        bt_save_setup3.Enabled = True
-        bt_save_setup4.Enabled = True
+        save_setup_buttons(True)
+    End Sub
+
+    Sub save_setup_buttons(ByVal enabled As Boolean)
+        bt_save_setup1.Enabled = enabled
+        bt_save_setup2.Enabled = enabled
+        bt_save_setup3.Enabled = enabled
+        bt_save_setup4.Enabled = enabled
     End Sub
 
     Private Sub Task_setting_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Schedul_ftp.CheckedChanged, Shedul_ON_startup.CheckedChanged, Spectrum_Archive.CheckedChanged, Spectrum_sun.CheckedChanged
@@ -105,10 +109,7 @@ Partial Public Class Histogram
         SaveSetting("Histogram", "Setup", "path_data", path_data)
         SaveSetting("Histogram", "Setup", "path_histo", path_histo)
         SaveSetting("Histogram", "Setup", "path_archive", path_archive)
-        bt_save_setup1.Enabled = False
-        bt_save_setup2.Enabled = False
-        bt_save_setup3.Enabled = False
-        bt_save_setup4.Enabled = False
+        save_setup_buttons(False)
     End Sub
 
     ''' <summary>
@@ -131,10 +132,7 @@ Partial Public Class Histogram
         path_data = GetSetting("Histogram", "Setup", "path_data", CurDir())
         path_histo = GetSetting("Histogram", "Setup", "path_histo", CurDir())
         path_archive = GetSetting("Histogram", "Setup", "path_archive", CurDir())
-        bt_save_setup1.Enabled = False
-        bt_save_setup2.Enabled = False
-        bt_save_setup3.Enabled = False
-        bt_save_setup4.Enabled = False
+        save_setup_buttons(False)
     End Sub
 
     ''' <summary>

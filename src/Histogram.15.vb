@@ -194,8 +194,8 @@ Partial Public Class Histogram
             ElseIf flag_file_histo.Checked Then
                 bt_Load_Histo_action()
             End If
+            ' The load has refreshed the day already.
             If Data_ok.Checked Then
-                refresh_all()
                 bt_save_data_action()
                 save_picture_action()
             End If
