@@ -9,6 +9,7 @@ Partial Public Class Histogram
     ''' </summary>
     Private Sub Histogram_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
+        maintenant = Now
         ReDim histo(235), histo_db_av(235), histo_db_max(235), histo_db_min(235)
         ReDim suite(143), suite_db_av(143), suite_db_max(143), suite_db_min(143)
         ReDim nb_hit_strike_120day(121), nb_hit_10min_120day(121), nb_hit_dbmax_120day(121), nb_hit_dbmin_120day(121)

@@ -40,11 +40,12 @@ Partial Public Class Histogram
     End Sub
 
     ''' <summary>
-    ''' Each second: takes the hour and minute from the clock and does the minute's work once.
+    ''' Each second: takes the present time, and its hour and minute, from the clock and does the minute's work once.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        hh = Now.Hour
-        mm = Now.Minute
+        maintenant = Now
+        hh = maintenant.Hour
+        mm = maintenant.Minute
         If hh * 60 + mm <> schedule_done Then
             schedule_done = hh * 60 + mm
             schedule_work()

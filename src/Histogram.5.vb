@@ -26,6 +26,7 @@ Partial Public Class Histogram
         ' Setup changes are redrawn only when data is marked as available; otherwise they only
         ' enable saving.
         If (Data_ok.Checked) Then
+            maintenant = Now
             refresh_result()
             draw_frame()
             draw_data()

@@ -94,6 +94,64 @@ Public Class ScheduleTests
     End Sub
 
     <Fact>
+    Public Sub A_load_of_today_after_the_start_shows_the_last_two_hours_and_no_false_alarm()
+        Run(Sub()
+                Dim folder As String = New_folder()
+                ' Slot s, up to the one now running, holds s Mod 5 + 1 strikes.
+                Dim strikes As New List(Of String)
+                For slot As Integer = 0 To Now.Hour * 6 + Now.Minute \ 10
+                    For k As Integer = 0 To slot Mod 5
+                        strikes.Add(Format(slot \ 6, "00") & ":" & (slot Mod 6) & k & ":00,-50")
+                    Next
+                Next
+                Write_LR(folder, Today, strikes.ToArray())
+                Dim form As Histogram = Start()
+                form.Alarm_10min0.Checked = True
+                form.Alarm_10min0_File.Checked = True
+                form.Timer1.Interval = 100000000 ' the schedule is on, but its minute work stays out of the test
+                Click(form, form.Bt_schedul_active)
+                Dim last As Integer
+                Do
+                    last = Now.Hour * 6 + Now.Minute \ 10 - 1
+                    Load_LR(form, Today)
+                Loop Until last = Now.Hour * 6 + Now.Minute \ 10 - 1
+                Dim boxes() As TextBox = {form.TB_10m, form.TB_20m, form.TB_30m, form.TB_40m, form.TB_50m, form.TB_60m, form.TB_70m, form.TB_80m, form.TB_90m, form.TB_100m, form.TB_110m, form.TB_120m}
+                For k As Integer = 0 To 11
+                    Assert.Equal(If(last - k >= 0, (last - k) Mod 5 + 1, 0).ToString, boxes(k).Text)
+                Next
+                ' From 00:00 to 00:09 the last ten minutes are yesterday's, and there were none.
+                Assert.Equal(last < 0, File.Exists("AL1_10min.txt"))
+                form.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub The_2355_work_after_a_fresh_start_draws_tomorrows_grid()
+        Run(Sub()
+                Dim folder As String = New_folder()
+                Dim form As Histogram = Start()
+                form.Spectrum_sun.Checked = True
+                Minute(form, 23, 55)
+                GetType(Histogram).GetField("calendrier", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, Today.AddDays(1))
+                form.sunrise()
+                Dim columns As New List(Of Integer)
+                For Each name As String In {"H_sunrise", "H_sunset"}
+                    columns.Add(Int(GetType(Histogram).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form) * 23.2083333333333333))
+                Next
+                ' The daylight bar runs along row 542 in the palette's colour from sunrise to sunset.
+                Dim bar As Color = New Bitmap(GetType(Histogram).Assembly.GetManifestResourceStream("custom_palet.png")).GetPixel(4, 5)
+                Dim drawn As New List(Of Integer)
+                Using grid As New Bitmap("picture5m.bmp")
+                    For x As Integer = 0 To 556
+                        If grid.GetPixel(x, 542).ToArgb = bar.ToArgb Then drawn.Add(x)
+                    Next
+                End Using
+                Assert.Equal(columns, {drawn.First, drawn.Last})
+                form.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub The_spectrum_archive_takes_yesterdays_name_with_or_without_the_year()
         Run(Sub()
                 Dim folder As String = New_folder()
