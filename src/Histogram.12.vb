@@ -402,7 +402,7 @@ Partial Public Class Histogram
                     ' to date_archive without adding one.
                     filelist = Mid(sb.ToString, 1, Len(sb.ToString) - 12)
                 Else
-                    filelist = Mid(sb.ToString, 1, Len(sb.ToString) - 12)
+                    filelist = Mid(sb.ToString, 1, Len(sb.ToString) - 16)
                 End If
                 Dim ligne1, ligne2, ligne3, ligne4 As String
                 ligne1 = "" : ligne2 = "" : ligne3 = "" : ligne4 = ""

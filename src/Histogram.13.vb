@@ -159,6 +159,7 @@ Partial Public Class Histogram
             If Alarm4_value.Value <= Alarm3_value.Value Then
                 Alarm4_value.Value = Alarm3_value.Value + 50
             End If
+            save_setup_enable()
         End If
     End Sub
 
@@ -419,6 +420,7 @@ Partial Public Class Histogram
                 Txt_ip_status.Refresh()
             End If
             If Mid(buffer, 1, 7) = "badauth" Then
+                Txt_ip_status.Text = "WARNING: The user name or password is wrong at " & date_now.ToString("HH:mm:ss")
                 Txt_ip_status.Refresh()
             End If
             If Mid(buffer, 1, 7) = "notfqdn" Then

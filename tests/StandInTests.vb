@@ -60,18 +60,21 @@ Public Class StandInTests
     End Sub
 
     <Fact>
-    Public Sub A_wrong_DynDns_password_leaves_the_registry_alone()
+    Public Sub A_wrong_DynDns_password_is_told_and_logged_and_leaves_the_registry_alone()
         Run(Sub()
                 Dim folder As String = New_folder()
                 Dim form As Histogram = Start()
                 Registry.SetValue(registry_home, "DnsCurrentIP", "0.0.0.0")
                 Registry.SetValue(registry_home, "DnsPassword", "wrong")
+                Registry.SetValue(registry_home, "DnsLog", "On")
                 Dim last_update As String = Now.AddHours(-2).ToString()
                 Registry.SetValue(registry_home, "DnsDateUpdate", last_update)
                 form.IP_Update_DynDns.Checked = True
                 Click(form, form.Check_IP)
                 Assert.Equal("0.0.0.0", Registry.GetValue(registry_home, "DnsCurrentIP", ""))
                 Assert.Equal(last_update, Registry.GetValue(registry_home, "DnsDateUpdate", ""))
+                Assert.StartsWith("WARNING: The user name or password is wrong", form.Txt_ip_status.Text)
+                Assert.StartsWith("WARNING: The user name or password is wrong", File.ReadAllText("ip_DynDns.log"))
                 form.Close()
             End Sub)
     End Sub
@@ -109,6 +112,22 @@ Public Class StandInTests
                 Dim archive As String = "0305_his.png"
                 Call New Bitmap(40, 40).Save(archive, Imaging.ImageFormat.Png)
                 Click(form, form.BT_ftp_mars)
+                Assert.Equal(File.ReadAllBytes(archive), File.ReadAllBytes(Received(archive)))
+                form.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Archive_FTP_now_with_the_year_option_sends_the_archive_picture()
+        Run(Sub()
+                Dim folder As String = New_folder()
+                Dim form As Histogram = Start()
+                form.Save_Archive_year.Checked = True
+                ' On the 1st "Now" runs the month's script with today's picture; otherwise it sends yesterday's.
+                Click(form, form.Archive_Generate_FTP_File_Histo)
+                Dim archive As String = If(Today.Day = 1, Today, Today.AddDays(-1)).ToString("yyyyMMdd") & "_his.png"
+                Call New Bitmap(40, 40).Save(archive, Imaging.ImageFormat.Png)
+                Click(form, form.Bt_FTP_Archive_now)
                 Assert.Equal(File.ReadAllBytes(archive), File.ReadAllBytes(Received(archive)))
                 form.Close()
             End Sub)

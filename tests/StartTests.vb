@@ -83,13 +83,15 @@ Public Class StartTests
         Run(Sub()
                 Dim folder As String = New_folder()
                 Dim form As Histogram = Start()
+                form.Alarm4_value.Value = 1000
+                Assert.Equal(form.Alarm3_value.Value + 50, form.Alarm4_value.Value)
+                Assert.True(form.bt_save_setup3.Enabled)
                 form.danger1_value.Value = 60
                 Assert.Equal(form.danger2_value.Value - 1, form.danger1_value.Value)
                 form.danger4_value.Value = 70
                 Assert.Equal(form.danger3_value.Value + 1, form.danger4_value.Value)
                 form.Alarm2_value.Value = 2000
                 Assert.Equal(form.Alarm3_value.Value - 50, form.Alarm2_value.Value)
-                Assert.True(form.bt_save_setup3.Enabled)
                 form.Close()
             End Sub)
     End Sub
