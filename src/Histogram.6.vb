@@ -957,10 +957,11 @@ Partial Public Class Histogram
                     maxi = suite(a)
                 End If
 
-                If mini > suite(a) Then
+                ' mini is 0 while no slot with strikes has set it, as when the 00H00 slot is empty.
+                If mini > suite(a) Or mini = 0 Then
                     mini_index = a
                 End If
-                If mini > suite(a) Then
+                If mini > suite(a) Or mini = 0 Then
                     mini = suite(a)
                 End If
                 '

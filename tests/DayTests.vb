@@ -23,6 +23,8 @@ Public Class DayTests
                 Assert.Equal("5", form.v_today.Text)
                 Assert.Equal("2", form.v_maxima.Text)
                 Assert.Equal("Max 14H30", form.Label_maxima.Text)
+                Assert.Equal("1", form.v_minima.Text)
+                Assert.Equal("Min  14H50", form.Label_minima.Text)
                 Assert.Equal("-20", form.v_dbMaxH.Text)
                 Assert.Equal("-70", form.v_dbMinL.Text)
                 Assert.Equal("15:00:00", form.db_max_precis.Text)
