@@ -194,7 +194,7 @@ Partial Public Class Histogram
     ''' The result is a COLORREF laid out as 0x00BBGGRR, with red in the low byte, unlike
     ''' Color.ToArgb. For a point outside the clipping region it returns CLR_INVALID.
     ''' </summary>
-    Declare Function GetPixel Lib "gdi32" (ByVal hdc As Long, ByVal x As Long, ByVal y As Long) As Long
+    Declare Function GetPixel Lib "gdi32" (ByVal hdc As IntPtr, ByVal x As Integer, ByVal y As Integer) As Integer
     ''' <summary>
     ''' cchBuffer counts characters, not bytes. A return larger than cchBuffer means the buffer was
     ''' too small, and the value is the size needed. Zero means failure, for example when the path
@@ -259,7 +259,7 @@ Partial Public Class Histogram
     ''' while the key is physically down. Testing the whole value against zero mixes the two.
     ''' </summary>
     Private Declare Function GetKeyState Lib "user32.dll" _
-             (ByVal iVirtualKey As Integer) As Long
+             (ByVal iVirtualKey As Integer) As Short
 
     Const scUserAgent As String = "API-Guide test program"
 

@@ -68,7 +68,7 @@ void keybd_event(unsigned char vk, unsigned char scan, int flags, int extra)
     }
 }
 
-long GetKeyState(int vk)
+short GetKeyState(int vk)
 {
     vk &= 0xff;
     return (key_down[vk] ? 0x8000 : 0) | key_toggle[vk];

@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class StartTests
 
-    Private Declare Function GetKeyState Lib "user32.dll" (ByVal iVirtualKey As Integer) As Long
+    Private Declare Function GetKeyState Lib "user32.dll" (ByVal iVirtualKey As Integer) As Short
 
     Private Shared ReadOnly day As New Date(2026, 12, 10)
 
