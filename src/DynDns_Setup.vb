@@ -14,9 +14,6 @@ Public Class DynDns_Setup
         Me.TX_Account.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\VB and VBA Program Settings\Histogram", "DnsAccount", "")
         Me.TX_Password.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\VB and VBA Program Settings\Histogram", "DnsPassword", "")
         Me.TX_HostName.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\VB and VBA Program Settings\Histogram", "DnsHostName", "")
-        ' Filling the text boxes raises TextChanged, which enables Save, so it is turned off again
-        ' here.
-        Me.BT_Save.Enabled = False
         Me.Lab_Last_IP_Update.Text = "Last IP Update = " & My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\VB and VBA Program Settings\Histogram", "DnsCurrentIP", "")
         Me.Lab_LastUpdate.Text = "Last Update = " & My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\VB and VBA Program Settings\Histogram", "DnsDateUpdate", "")
         Dim StartupDate As DateTime
@@ -42,6 +39,9 @@ Public Class DynDns_Setup
         Else
             Me.Ch_wilcard.Checked = True
         End If
+        ' Filling the text boxes and the check boxes raises their change events, which enable
+        ' Save, so it is turned off again here.
+        Me.BT_Save.Enabled = False
     End Sub
 
     Private Sub BT_Refresh_Click(sender As System.Object, e As System.EventArgs) Handles BT_Refresh.Click
@@ -115,6 +115,7 @@ Public Class DynDns_Setup
         Else
             Keysoftware.SetValue("DnsWildcard", "On")
         End If
+        Keysoftware.Close()
         timer_restart()
     End Sub
 

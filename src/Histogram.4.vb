@@ -326,6 +326,7 @@ skip:
             '' If no registry folder, Start to write initial data
             myKey.SetValue("SunHisto", "Type2")
         End If
+        myKey.Close()
 
     End Sub
 
