@@ -193,11 +193,14 @@ Partial Public Class Histogram
         ligne1 = "" : ligne2 = "" : ligne3 = "" : ligne4 = ""
         '-----------write the first line with the date-----------
         FileOpen(1, "push_Head.txt", OpenMode.Input)
-        Input(1, ligne1)
-        Input(1, ligne2)
-        Input(1, ligne3)
-        Input(1, ligne4)
-        FileClose(1)
+        Try
+            Input(1, ligne1)
+            Input(1, ligne2)
+            Input(1, ligne3)
+            Input(1, ligne4)
+        Finally
+            FileClose(1)
+        End Try
 
         ii = "push_m" : path_name = "" : filename = ""
         Dim Year_of_file As String = ""
@@ -408,11 +411,14 @@ Partial Public Class Histogram
                 ligne1 = "" : ligne2 = "" : ligne3 = "" : ligne4 = ""
                 '-----------write the first line with the date-----------
                 FileOpen(1, "push_Head.txt", OpenMode.Input)
-                Input(1, ligne1)
-                Input(1, ligne2)
-                Input(1, ligne3)
-                Input(1, ligne4)
-                FileClose(1)
+                Try
+                    Input(1, ligne1)
+                    Input(1, ligne2)
+                    Input(1, ligne3)
+                    Input(1, ligne4)
+                Finally
+                    FileClose(1)
+                End Try
                 FileOpen(1, "push_eco.txt", OpenMode.Output)
                 PrintLine(1, ligne1)
                 PrintLine(1, ligne2)
