@@ -52,8 +52,8 @@ Partial Public Class Histogram
         Dim time1 As Double
 
         'Dst start and end
-        start_dst = New DateTime(CInt(Now.ToString("yyyy")), 3, 31)
-        end_dst = New DateTime(CInt(Now.ToString("yyyy")), 10, 31)
+        start_dst = New DateTime(CInt(calendrier.ToString("yyyy")), 3, 31)
+        end_dst = New DateTime(CInt(calendrier.ToString("yyyy")), 10, 31)
 
         'Sunday last of the month
         For time1 = 0 To 6
@@ -67,7 +67,8 @@ Partial Public Class Histogram
             End If
         Next
 
-        ' With no year given, CDate takes 1 January of the current year.
+        ' With no year given, CDate takes 1 January of the current year. The three day counts are
+        ' only compared with each other, so a calendrier in another year still compares right.
         date1 = CDate("01/01")
         Dim start_dst1 As Long = DateDiff("d", date1, start_dst)
         Dim end_dst1 As Long = DateDiff("d", date1, end_dst)
