@@ -70,6 +70,8 @@ Partial Public Class Histogram
         Dim g As Graphics = Graphics.FromImage(picture8)
         Dim myBrush As New SolidBrush(System.Drawing.Color.FromArgb(255, 0, 0, 0))
         g.FillRectangle(myBrush, 0, 0, 557, 557)
+        myBrush.Dispose()
+        g.Dispose()
         Picture.Image = picture8
 
         Data_ok.Checked = False

@@ -509,7 +509,7 @@ Partial Public Class Histogram
             If temp_val > 0 Then
                 For x_position = 0 To Int(((temp_val / v_courbe) * 431))
                     i = (x_position / 431) * 49
-                    pc_draw_graph_100 = custom_palet.GetPixel(i, 4)
+                    pc_draw_graph_100 = custom_palet.GetPixel(i, 3)
                     pc_draw_graph = New Pen(pc_draw_graph_100, 1)
                     draw_picture8.DrawLine(pc_draw_graph, x_position + 62, 274, x_position + 62, 284)
                 Next
@@ -784,6 +784,7 @@ Partial Public Class Histogram
         ' Runs only after all drawing into picture8 is done, and only for today while Timer1 is
         ' running with both options checked.
         If (Timer1.Enabled And calendrier.ToString("dd/MM/yyyy") = maintenant.ToString("dd/MM/yyyy")) AndAlso (IP_checkHours.Checked And IP_histogram.Checked) Then IP_crypte_picture()
+        draw_picture8.Dispose()
 
 
     End Sub
