@@ -5,6 +5,7 @@ Imports System.IO
 
 Partial Public Class Histogram
     Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
@@ -3780,5 +3781,6 @@ Partial Public Class Histogram
         Me.PerformLayout()
 
     End Sub
+#End Region
 
 End Class
