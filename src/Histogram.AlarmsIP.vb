@@ -219,7 +219,7 @@ Partial Public Class Histogram
         ' ip_now.txt is missing on the first run. ipold then stays "", and the first good IP
         ' counts as a change.
         yes_no = My.Computer.FileSystem.FileExists("ip_now.txt")
-        If yes_no.ToString = True Then
+        If yes_no Then
             FileOpen(1, "ip_now.txt", OpenMode.Input)
             Input(1, ipold)
             FileClose(1)

@@ -4,7 +4,7 @@ Partial Public Class Histogram
     Sub draw_new_spectrum()
 
         '**********more easy reading when the main programm is displayed*****
-        Dim dummy_calendrier As String = calendrier
+        Dim dummy_calendrier As Date = calendrier
         '*************
         Dim small_font As New Font("MS reference sans serif", 8)
         Dim canvas As New SolidBrush(Color.FromArgb(255, 0, 0, 0))
@@ -146,7 +146,7 @@ Partial Public Class Histogram
         g.DrawString("New Spectrum is prepared", small_font, color_pen_B, 59, 245)
         Picture.Image = picture8
         '**************re-modify**********
-        calendrier = CType(dummy_calendrier, Date)
+        calendrier = dummy_calendrier
     End Sub
 
     Private Sub Archive_Generate_FTP_File_Histo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Archive_Generate_FTP_File_Histo.Click
@@ -348,11 +348,11 @@ Partial Public Class Histogram
                 If Save_Archive_year.Checked = True Then
                     date_archive = Year_of_file & date_archive
                 End If
-                If Not CBool(My.Computer.FileSystem.FileExists(path_archive & "\" & date_archive & "_his.png").ToString) Then
+                If Not My.Computer.FileSystem.FileExists(path_archive & "\" & date_archive & "_his.png") Then
                     picture8.Save(path_archive & IO.Path.DirectorySeparatorChar & date_archive & "_his.png", Imaging.ImageFormat.Png)
                 End If
                 If Archive_ftp_file_with_spectrogram.Checked = True Then
-                    If Not CBool(My.Computer.FileSystem.FileExists(path_archive & "\" & date_archive & "_spe.png").ToString) Then
+                    If Not My.Computer.FileSystem.FileExists(path_archive & "\" & date_archive & "_spe.png") Then
                         picture8.Save(path_archive & IO.Path.DirectorySeparatorChar & date_archive & "_spe.png", Imaging.ImageFormat.Png)
                     End If
                 End If

@@ -1370,11 +1370,11 @@ Partial Public Class Histogram
             'Alarm due to 10 minutes no strike
             '*********************
             If (Alarm_10min0.Checked = True And Val(TB_10m.Text) = 0) Then
-                If (My.Computer.FileSystem.FileExists("AL1_10min.wav").ToString) Then
+                If (My.Computer.FileSystem.FileExists("AL1_10min.wav")) Then
                     My.Computer.Audio.Play("AL1_10min.wav", AudioPlayMode.Background) ' executing this code while the sound is played
                 End If
                 If (Alarm_batch.Checked = True) Then
-                    If (My.Computer.FileSystem.FileExists("AL1_10min.bat").ToString) Then
+                    If (My.Computer.FileSystem.FileExists("AL1_10min.bat")) Then
                         ' With Wait set to True, Shell holds this method, and the form with it,
                         ' for up to 10000 ms until the batch file ends.
                         Shell("AL1_10min.bat", AppWinStyle.NormalFocus, True, 10000)
@@ -1382,7 +1382,7 @@ Partial Public Class Histogram
                 End If
                 ' The file is written only when absent, so an existing alarm file is left
                 ' untouched on later refreshes.
-                If (Alarm_10min0_File.Checked = True And Not CBool(My.Computer.FileSystem.FileExists("AL1_10min.txt").ToString)) Then
+                If (Alarm_10min0_File.Checked = True And Not My.Computer.FileSystem.FileExists("AL1_10min.txt")) Then
                     FileOpen(1, "AL1_10min.txt", OpenMode.Output)
                     PrintLine(1, "This file is generated because the last 10 minutes no strike is detected")
                     FileClose(1)
@@ -1395,7 +1395,7 @@ Partial Public Class Histogram
             If (Alarm_10min0.Checked = True And Val(TB_10m.Text) <> 0) Then
                 ' The file is removed only while the file option is on. Turning the option off
                 ' while a file exists leaves the file in place.
-                If (Alarm_10min0_File.Checked = True And CBool(My.Computer.FileSystem.FileExists("AL1_10min.txt").ToString)) Then
+                If (Alarm_10min0_File.Checked = True And My.Computer.FileSystem.FileExists("AL1_10min.txt")) Then
                     Kill("AL1_10min.txt")
                 End If
             End If
@@ -1408,7 +1408,7 @@ Partial Public Class Histogram
                 Application.DoEvents()
                 Thread.Sleep(10000)
 
-                If (My.Computer.FileSystem.FileExists("AL1_reboot.wav").ToString) Then
+                If (My.Computer.FileSystem.FileExists("AL1_reboot.wav")) Then
                     My.Computer.Audio.Play("AL1_reboot.wav", AudioPlayMode.Background) ' executing this code while the sound is played()
                     Application.DoEvents()
                     Thread.Sleep(10000)
@@ -1429,11 +1429,11 @@ Partial Public Class Histogram
                     ' 4 has no b = 0 guard, so it fires even after the no-strike alarm set b to 1,
                     ' and b becomes 2. Lower levels each require b = 0, so only the highest
                     ' enabled level reached plays.
-                    If (My.Computer.FileSystem.FileExists("AL4_danger.wav").ToString) Then
+                    If (My.Computer.FileSystem.FileExists("AL4_danger.wav")) Then
                         My.Computer.Audio.Play("AL4_danger.wav", AudioPlayMode.Background) ' executing this code while the sound is played
                     End If
                     If (Alarm_batch.Checked = True) Then
-                        If (My.Computer.FileSystem.FileExists("AL4_danger.bat").ToString) Then
+                        If (My.Computer.FileSystem.FileExists("AL4_danger.bat")) Then
                             Shell("AL4_danger.bat", AppWinStyle.NormalFocus, True, 10000)
                         End If
                     End If
@@ -1443,11 +1443,11 @@ Partial Public Class Histogram
                 'danger level 3
                 '
                 If ((Val(Danger_value.Text) >= danger3_value.Value) And (danger3_enable.Checked = True) And (b = 0)) Then
-                    If (My.Computer.FileSystem.FileExists("AL3_danger.wav").ToString) Then
+                    If (My.Computer.FileSystem.FileExists("AL3_danger.wav")) Then
                         My.Computer.Audio.Play("AL3_danger.wav", AudioPlayMode.Background) ' executing this code while the sound is played
                     End If
                     If (Alarm_batch.Checked = True) Then
-                        If (My.Computer.FileSystem.FileExists("AL3_danger.bat").ToString) Then
+                        If (My.Computer.FileSystem.FileExists("AL3_danger.bat")) Then
                             Shell("AL3_danger.bat", AppWinStyle.NormalFocus, True, 10000)
                         End If
                     End If
@@ -1457,11 +1457,11 @@ Partial Public Class Histogram
                 'danger level 2
                 '
                 If ((Val(Danger_value.Text) >= danger2_value.Value) And (danger2_enable.Checked = True) And (b = 0)) Then
-                    If (My.Computer.FileSystem.FileExists("AL2_danger.wav").ToString) Then
+                    If (My.Computer.FileSystem.FileExists("AL2_danger.wav")) Then
                         My.Computer.Audio.Play("AL2_danger.wav", AudioPlayMode.Background) ' executing this code while the sound is played
                     End If
                     If (Alarm_batch.Checked = True) Then
-                        If (My.Computer.FileSystem.FileExists("AL2_danger.bat").ToString) Then
+                        If (My.Computer.FileSystem.FileExists("AL2_danger.bat")) Then
                             Shell("AL2_danger.bat", AppWinStyle.NormalFocus, True, 10000)
                         End If
                     End If
@@ -1471,11 +1471,11 @@ Partial Public Class Histogram
                 'danger level 1
                 '
                 If ((Val(Danger_value.Text) >= danger1_value.Value) And (danger1_enable.Checked = True) And (b = 0)) Then
-                    If (My.Computer.FileSystem.FileExists("AL1_danger.wav").ToString) Then
+                    If (My.Computer.FileSystem.FileExists("AL1_danger.wav")) Then
                         My.Computer.Audio.Play("AL1_danger.wav", AudioPlayMode.Background) ' executing this code while the sound is played
                     End If
                     If (Alarm_batch.Checked = True) Then
-                        If (My.Computer.FileSystem.FileExists("AL1_danger.bat").ToString) Then
+                        If (My.Computer.FileSystem.FileExists("AL1_danger.bat")) Then
                             Shell("AL1_danger.bat", AppWinStyle.NormalFocus, True, 10000)
                         End If
                     End If
@@ -1487,11 +1487,11 @@ Partial Public Class Histogram
                 If ((Val(TB_10m.Text) >= Alarm4_value.Value) And (Alarm4_enable.Checked = True) And (b = 0)) Then
                     ' Quantity alarms run only when no danger level fired. They compare the last
                     ' 10-minute count, so with TB_10m at 0 only a threshold of 0 can trigger one.
-                    If (My.Computer.FileSystem.FileExists("AL4_quantity.wav").ToString) Then
+                    If (My.Computer.FileSystem.FileExists("AL4_quantity.wav")) Then
                         My.Computer.Audio.Play("AL4_quantity.wav", AudioPlayMode.Background) ' executing this code while the sound is played
                     End If
                     If (Alarm_batch.Checked = True) Then
-                        If (My.Computer.FileSystem.FileExists("AL4_quantity.bat").ToString) Then
+                        If (My.Computer.FileSystem.FileExists("AL4_quantity.bat")) Then
                             Shell("AL4_quantity.bat", AppWinStyle.NormalFocus, True, 10000)
                         End If
                     End If
@@ -1501,11 +1501,11 @@ Partial Public Class Histogram
                 'quantity level 3
                 '
                 If ((Val(TB_10m.Text) >= Alarm3_value.Value) And (Alarm3_enable.Checked = True) And (b = 0)) Then
-                    If (My.Computer.FileSystem.FileExists("AL3_quantity.wav").ToString) Then
+                    If (My.Computer.FileSystem.FileExists("AL3_quantity.wav")) Then
                         My.Computer.Audio.Play("AL3_quantity.wav", AudioPlayMode.Background) ' executing this code while the sound is played
                     End If
                     If (Alarm_batch.Checked = True) Then
-                        If (My.Computer.FileSystem.FileExists("AL3_quantity.bat").ToString) Then
+                        If (My.Computer.FileSystem.FileExists("AL3_quantity.bat")) Then
                             Shell("AL3_quantity.bat", AppWinStyle.NormalFocus, True, 10000)
                         End If
                     End If
@@ -1515,11 +1515,11 @@ Partial Public Class Histogram
                 'Quantity level 2
                 '
                 If ((Val(TB_10m.Text) >= Alarm2_value.Value) And (Alarm2_enable.Checked = True) And (b = 0)) Then
-                    If (My.Computer.FileSystem.FileExists("AL2_quantity.wav").ToString) Then
+                    If (My.Computer.FileSystem.FileExists("AL2_quantity.wav")) Then
                         My.Computer.Audio.Play("AL2_quantity.wav", AudioPlayMode.Background) ' executing this code while the sound is played
                     End If
                     If (Alarm_batch.Checked = True) Then
-                        If (My.Computer.FileSystem.FileExists("AL2_quantity.bat").ToString) Then
+                        If (My.Computer.FileSystem.FileExists("AL2_quantity.bat")) Then
                             Shell("AL2_quantity.bat", AppWinStyle.NormalFocus, True, 10000)
                         End If
                     End If
@@ -1529,11 +1529,11 @@ Partial Public Class Histogram
                 'quantity level 1
                 '
                 If ((Val(TB_10m.Text) >= Alarm1_value.Value) And (Alarm1_enable.Checked = True) And (b = 0)) Then
-                    If (My.Computer.FileSystem.FileExists("AL1_quantity.wav").ToString) Then
+                    If (My.Computer.FileSystem.FileExists("AL1_quantity.wav")) Then
                         My.Computer.Audio.Play("AL1_quantity.wav", AudioPlayMode.Background) ' executing this code while the sound is played
                     End If
                     If (Alarm_batch.Checked = True) Then
-                        If (My.Computer.FileSystem.FileExists("AL1_quantity.bat").ToString) Then
+                        If (My.Computer.FileSystem.FileExists("AL1_quantity.bat")) Then
                             Shell("AL1_quantity.bat", AppWinStyle.NormalFocus, True, 10000)
                         End If
                     End If

@@ -70,7 +70,7 @@ Partial Public Class Histogram
 
         ' By default only the next day's file is created and shifted. The checkbox extends this to
         ' the next 120 days.
-        cnt_pointer = CInt("1")
+        cnt_pointer = 1
         If Generate_120days.Checked Then
             cnt_pointer = 120
         End If
@@ -80,7 +80,7 @@ Partial Public Class Histogram
             sortie2_his_120day = calendrier.AddDays(cnt_cnt_day).ToString("yyyyMMdd")
             ' Only missing files are created. Existing future files keep their data and are
             ' shifted below.
-            If Not CBool(My.Computer.FileSystem.FileExists(path_histo + "\" + sortie2_his_120day + "N.his").ToString) Then
+            If Not My.Computer.FileSystem.FileExists(path_histo + "\" + sortie2_his_120day + "N.his") Then
                 FileOpen(1, path_histo + "\" + sortie2_his_120day + "N.his", OpenMode.Output)
                 PrintLine(1, "version = " + version)
                 PrintLine(1, "Histogram data for the " + calendrier.AddDays(cnt_cnt_day).ToString("dd/MM/yyyy"))

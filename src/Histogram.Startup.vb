@@ -14,7 +14,7 @@ Partial Public Class Histogram
     ''' </summary>
     Sub push_his_txt_exist()
         Dim exist As Boolean = My.Computer.FileSystem.FileExists("push_his.txt")
-        If exist.ToString <> True Then
+        If Not exist Then
 
             ' Every block uses file number 1, so each file must be closed before the next
             ' FileOpen. OpenMode.Output creates the file.
@@ -33,7 +33,7 @@ Partial Public Class Histogram
 
 
         exist = My.Computer.FileSystem.FileExists("push_Head.txt")
-        If exist.ToString <> True Then
+        If Not exist Then
 
             FileOpen(1, "push_Head.txt", OpenMode.Output)
             PrintLine(1, "Open ftp.server.com")
@@ -54,7 +54,7 @@ Partial Public Class Histogram
         End If
 
         exist = My.Computer.FileSystem.FileExists("push_ip.txt")
-        If exist.ToString <> True Then
+        If Not exist Then
 
             FileOpen(1, "push_ip.txt", OpenMode.Output)
             PrintLine(1, "Open ftp.server.com")
@@ -81,7 +81,7 @@ Partial Public Class Histogram
         exist = My.Computer.FileSystem.FileExists("ip_now.txt")
 
 
-        If exist.ToString = True Then
+        If exist Then
 
             Dim last_ip As String = ""
             FileOpen(1, "ip_now.txt", OpenMode.Input)
@@ -157,7 +157,7 @@ skip:
         Dim exist As Boolean
         exist = My.Computer.FileSystem.FileExists("histogram.hit")
 
-        If exist.ToString = True Then
+        If exist Then
             ' Cleared first so that a key absent from the file ends up empty instead of keeping
             ' the value from an earlier load.
             hit_10min = ""
