@@ -175,7 +175,7 @@ Partial Public Class Histogram
         Dim int_new_version, int_version As Integer
 
         buffer = Space(5000)
-        hSession = InternetOpen(scUserAgent, 1, vbNullString, vbNullString, 0&)
+        hSession = InternetOpen(scUserAgent, INTERNET_OPEN_TYPE_DIRECT, vbNullString, vbNullString, 0&)
         hInternet = InternetOpenUrl(hSession, "http://updates.example/Detecteur3/Antenna/HPversion.htm", vbNullString, 0, INTERNET_FLAG_RELOAD, 0)
         lReturn = InternetReadFile(hInternet, buffer, 5000, longrc)
         lReturn = InternetCloseHandle(hInternet)
@@ -277,7 +277,7 @@ Partial Public Class Histogram
         Dim i, j As Integer
 
         buffer = Space(5000)
-        hSession = InternetOpen(scUserAgent, 1, vbNullString, vbNullString, 0&)
+        hSession = InternetOpen(scUserAgent, INTERNET_OPEN_TYPE_DIRECT, vbNullString, vbNullString, 0&)
         hInternet = InternetOpenUrl(hSession, sURL, vbNullString, 0, INTERNET_FLAG_RELOAD, 0)
         lReturn = InternetReadFile(hInternet, buffer, 5000, longrc)
         lReturn = InternetCloseHandle(hInternet)
@@ -392,7 +392,7 @@ Partial Public Class Histogram
         End If
 
         If get_ddns <> 0 Then
-            hSession = InternetOpen(scUserAgent, 1, vbNullString, vbNullString, 0)
+            hSession = InternetOpen(scUserAgent, INTERNET_OPEN_TYPE_DIRECT, vbNullString, vbNullString, 0)
             hInternet = InternetOpenUrl(hSession, url_call, vbNullString, 0, INTERNET_FLAG_RELOAD, 0)
             lReturn = InternetReadFile(hInternet, buffer, 5000, longrc)
             lReturn = InternetCloseHandle(hInternet)
