@@ -23,8 +23,6 @@ Partial Public Class Histogram
         Dim b As Integer           'Alarm
         Dim temp As Double
         Dim temp2 As Double
-        Dim load_120day_checked As Integer
-        Dim fichier As Integer
 
         ' The slot boxes are enabled only in strike-count mode. dB mode disables them.
         If str_db.Checked = False Then  ' display db
@@ -900,8 +898,6 @@ Partial Public Class Histogram
 
         Dim Index As Integer       'Localization index
 
-        Dim db_max_today_index As Double      'Index of highest db value for today
-        Dim db_min_today_index As Double      'Index of lowest db value for today
         Dim db_max_hight_today_index As Double   'Index of highest db (in hight) value for today
         Dim db_max_low_today_index As Double  'Index of highest db (in low) value for today
         Dim db_min_hight_today_index As Double   'Index of lowest db (in hight) value for today
@@ -910,18 +906,11 @@ Partial Public Class Histogram
         Dim maxi_index As Double  'Localisation by vector
         Dim mini As Double       'Result by vector
         Dim mini_index As Double  'Localisation by vector
-        Dim db_max_today As Double   'Result by vector
         Dim db_max_hight_today As Double  'Result by vector
         Dim db_max_low_today As Double  'Result by vector
-        Dim db_min_today As Double   'Result by vector
         Dim db_min_hight_today As Double  'Result by vector
         Dim db_min_low_today As Double  'Result by vector
-        Dim db_max_hight As Double   'Result by vector
-        Dim db_max_low As Double   'Result by vector
-        Dim db_min_hight As Double   'Result by vector
-        Dim db_min_low As Double  'Result by vector
         Dim today_value As Double  'Today value
-        Dim database As String   'Database session monitoring
 
         today_value = 0
         maxi = 0       'init values
@@ -968,8 +957,7 @@ Partial Public Class Histogram
                 'db.. max
                 '
                 If db_max_hight_today < suite_db_max(a) Then
-                    ' This index feeds the "Max dB H" label.
-                    db_max_today_index = a
+                    db_max_hight_today_index = a
                 End If
                 If db_max_hight_today < suite_db_max(a) Then
                     db_max_hight_today = suite_db_max(a)
@@ -978,8 +966,7 @@ Partial Public Class Histogram
                 'db max low
                 '
                 If db_max_low_today > suite_db_max(a) Then
-                    ' This index feeds the "Max dB L" label.
-                    db_max_hight_today_index = a
+                    db_max_low_today_index = a
                 End If
                 If db_max_low_today > suite_db_max(a) Then
                     db_max_low_today = suite_db_max(a)
@@ -988,8 +975,7 @@ Partial Public Class Histogram
                 'db min
                 '
                 If db_min_hight_today < suite_db_min(a) Then
-                    ' This index feeds the "Min dB H" label.
-                    db_max_low_today_index = a
+                    db_min_hight_today_index = a
                 End If
                 If db_min_hight_today < suite_db_min(a) Then
                     db_min_hight_today = suite_db_min(a)
@@ -998,8 +984,7 @@ Partial Public Class Histogram
                 'db min low
                 '
                 If db_min_low_today > suite_db_min(a) Then
-                    ' This index feeds the "Min dB L" label.
-                    db_min_today_index = a
+                    db_min_low_today_index = a
                 End If
                 If db_min_low_today > suite_db_min(a) Then
                     db_min_low_today = suite_db_min(a)
@@ -1027,17 +1012,17 @@ Partial Public Class Histogram
         v_dbMaxH.Update()
         v_dbMaxL.Text = db_max_low_today
         v_dbMaxL.Update()
-        Label_dbMaxH.Text = "Max dB H " + heure(db_max_today_index)
+        Label_dbMaxH.Text = "Max dB H " + heure(db_max_hight_today_index)
         Label_dbMaxH.Update()
-        Label_dbMaxL.Text = "Max dB L " + heure(db_max_hight_today_index)
+        Label_dbMaxL.Text = "Max dB L " + heure(db_max_low_today_index)
         Label_dbMaxL.Update()
         v_dbMinH.Text = db_min_hight_today
         v_dbMinH.Update()
         v_dbMinL.Text = db_min_low_today
         v_dbMinL.Update()
-        Label_dbMinH.Text = "Min dB H " + heure(db_max_low_today_index)
+        Label_dbMinH.Text = "Min dB H " + heure(db_min_hight_today_index)
         Label_dbMinH.Update()
-        Label_dbMinL.Text = "Min dB L " + heure(db_min_today_index)
+        Label_dbMinL.Text = "Min dB L " + heure(db_min_low_today_index)
         Label_dbMinL.Update()
 
         '****************************************************************************
@@ -1323,11 +1308,8 @@ Partial Public Class Histogram
             ' temp=total nb of strike for the last 2 hours /12
             ' temp2= variation in the last 2 hours
             ' Value in the last 10 minutes  * temp 2 / (last 120 days renew for this hit_10min divided by 2) 
-            Dim graph_value1 As Double ' last ten minute 0 to n
-            Dim stat_value2 As Double ' last 120 day
             Dim diff_value3 As Double ' difference
 
-            graph_value1 = 0
             temp2 = 0
             diff_value3 = 0
 
