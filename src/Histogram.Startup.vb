@@ -2,7 +2,6 @@ Imports Microsoft.Win32
 Imports System.Drawing.Graphics
 Imports System.Security.Cryptography
 Imports System.Drawing.Bitmap
-Imports WindowsApplication1.SuncalcVB
 Imports System.Drawing.Imaging
 
 Partial Public Class Histogram
