@@ -334,7 +334,7 @@ skip:
     ''' <summary>
     ''' Builds one ToolTip and attaches a help text to each control.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Tooltips_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim toolTip1 As New ToolTip()
 
         '' Create the ToolTip and associate with the Form container.
