@@ -31,8 +31,8 @@ Partial Public Class Histogram
         Dim pen_grey32 As New Pen(Color.FromArgb(255, 32, 32, 32), 1)
         Dim font1, font2, font3, font4 As Font
         Dim text As String
-        Dim x As Single
-        Dim y As Single
+        Dim text_height As Single
+        Dim text_width As Single
         Dim tx, ty As Object
         Dim i As Integer
         ' Black over the full 557 by 557 bitmap, so nothing from the previous frame stays visible.
@@ -40,25 +40,23 @@ Partial Public Class Histogram
         'this chunk below is for the title display
         text = "STRIKE HISTOGRAM"
         font1 = New Font("MS reference sans serif", 14)
-        ' Note the swap: x holds the text height and y holds its width, here and in every measured
-        ' block below.
-        x = g.MeasureString(text, font1).Height
-        y = g.MeasureString(text, font1).Width
+        text_height = g.MeasureString(text, font1).Height
+        text_width = g.MeasureString(text, font1).Width
         ' Centres the text on the 557 px bitmap; a 200 px wide title gives Int(278.5 - 100) = 178.
-        tx = Int(557 / 2 - y / 2)
+        tx = Int(557 / 2 - text_width / 2)
         ty = 3
-        g.FillRectangle(solidbrush_green, tx, ty + 2, y - 3, x - 3)
+        g.FillRectangle(solidbrush_green, tx, ty + 2, text_width - 3, text_height - 3)
         g.DrawString(text, font1, solidbrush_yellow, tx, ty)
         text = version & " " & machine_name
         font4 = New Font("MS reference sans serif", 8)
-        ' The version width is kept in y so the smaller machine name starts just after the version
-        ' text.
-        y = g.MeasureString(version, font4).Width
+        ' The version width is kept in text_width so the smaller machine name starts just after the
+        ' version text.
+        text_width = g.MeasureString(version, font4).Width
         tx = 0
         ty = 12
         g.DrawString(version, font4, solidbrush_white, tx, ty)
         font4 = New Font("MS reference sans serif", 7)
-        g.DrawString(machine_name, font4, solidbrush_white, y - 2, ty + 2)
+        g.DrawString(machine_name, font4, solidbrush_white, text_width - 2, ty + 2)
         ' Comparing dd/MM/yyyy strings ignores the time of day. A past day shows the date only,
         ' and today also shows the clock time.
         If calendrier.ToString("dd/MM/yyyy") <> maintenant.ToString("dd/MM/yyyy") Then
@@ -67,11 +65,11 @@ Partial Public Class Histogram
             text = maintenant.ToString(CultureDate & " HH:mm")
         End If
         font4 = New Font("MS reference sans serif", 8)
-        x = g.MeasureString(text, font4).Height
-        y = g.MeasureString(text, font4).Width
+        text_height = g.MeasureString(text, font4).Height
+        text_width = g.MeasureString(text, font4).Width
         tx = 0
         ty = 0
-        g.FillRectangle(solidbrush_red, tx + 1, ty + 2, y - 2, x - 3)
+        g.FillRectangle(solidbrush_red, tx + 1, ty + 2, text_width - 2, text_height - 3)
         g.DrawString(text, font4, solidbrush_white, tx, ty)
         ' The histogram plot is 432 px wide from x = 62, which is 24 hours of 18 px each.
         g.FillRectangle(solidbrush_grey16, 62, 320, 432, 200)
@@ -142,12 +140,12 @@ Partial Public Class Histogram
         g.DrawString("quantity", font3, solidbrush_white, 501, 539)
         text = "TODAY"
         font2 = New Font("MS reference sans serif", 8)
-        x = g.MeasureString("TODAY", font2).Height
-        y = g.MeasureString("TODAY", font2).Width
+        text_height = g.MeasureString("TODAY", font2).Height
+        text_width = g.MeasureString("TODAY", font2).Width
         ' Same centring as the title, using the 8 pt font.
-        tx = Int(557 / 2 - y / 2)
+        tx = Int(557 / 2 - text_width / 2)
         ty = 303
-        g.FillRectangle(solidbrush_green, tx, ty + 2, y + 2, x - 3)
+        g.FillRectangle(solidbrush_green, tx, ty + 2, text_width + 2, text_height - 3)
         g.DrawString("TODAY", font2, solidbrush_yellow, tx, ty)
         ' One 24 px strip split into two 12 px rows, activity on top and danger below, with LOW at
         ' the left end and HIGH at the right.
@@ -163,11 +161,11 @@ Partial Public Class Histogram
         g.FillRectangle(solidbrush_green, 460, 299, 35, 11)
         g.DrawString("HIGH", font3, solidbrush_white, 461, 298)
         text = "THE LAST 120 DAYS"
-        x = g.MeasureString(text, font2).Height
-        y = g.MeasureString(text, font2).Width
-        tx = Int(557 / 2 - y / 2)
+        text_height = g.MeasureString(text, font2).Height
+        text_width = g.MeasureString(text, font2).Width
+        tx = Int(557 / 2 - text_width / 2)
         ty = 128
-        g.FillRectangle(solidbrush_green, tx, ty + 2, y + 2, x - 3)
+        g.FillRectangle(solidbrush_green, tx, ty + 2, text_width + 2, text_height - 3)
         g.DrawString(text, font2, solidbrush_yellow, tx, ty)
         ' The 120-day chart is 484 px wide from x = 10.
         g.FillRectangle(solidbrush_grey16, 10, 145, 484, 100)
@@ -199,37 +197,37 @@ Partial Public Class Histogram
         g.DrawLine(pen_grey64, i, 35, i, 124)
         i = 149
         text = "SCORE RECORDED IN 120 DAYS"
-        x = g.MeasureString(text, font2).Height
-        y = g.MeasureString(text, font2).Width
+        text_height = g.MeasureString(text, font2).Height
+        text_width = g.MeasureString(text, font2).Width
         ' Centres the header on the column centre i; here that is x = 149 for the record table.
-        tx = i - y / 2
+        tx = i - text_width / 2
         ty = 30
-        g.FillRectangle(solidbrush_grey64, tx - 3, ty + 2, y + 8, x - 3)
+        g.FillRectangle(solidbrush_grey64, tx - 3, ty + 2, text_width + 8, text_height - 3)
         g.DrawString(text, font2, solidbrush_yellow, tx, ty)
         i = 86
         text = "Max. strikes in one day"
-        x = g.MeasureString(text, font2).Height
-        y = g.MeasureString(text, font2).Width
-        tx = i - y / 2
+        text_height = g.MeasureString(text, font2).Height
+        text_width = g.MeasureString(text, font2).Width
+        tx = i - text_width / 2
         ty = 49
         g.DrawString(text, font2, solidbrush_white, tx, ty)
         text = "Max. strikes in 10 min."
-        x = g.MeasureString(text, font2).Height
-        y = g.MeasureString(text, font2).Width
-        tx = i - y / 2
+        text_height = g.MeasureString(text, font2).Height
+        text_width = g.MeasureString(text, font2).Width
+        tx = i - text_width / 2
         ty = 81
         g.DrawString(text, font2, solidbrush_white, tx, ty)
         i = 227
         text = "Max. signal strength"
-        x = g.MeasureString(text, font2).Height
-        y = g.MeasureString(text, font2).Width
-        tx = i - y / 2
+        text_height = g.MeasureString(text, font2).Height
+        text_width = g.MeasureString(text, font2).Width
+        tx = i - text_width / 2
         ty = 45
         g.DrawString(text, font2, solidbrush_white, tx, ty)
         text = "Min. signal strength"
-        x = g.MeasureString(text, font2).Height
-        y = g.MeasureString(text, font2).Width
-        tx = i - y / 2
+        text_height = g.MeasureString(text, font2).Height
+        text_width = g.MeasureString(text, font2).Width
+        tx = i - text_width / 2
         ty = 84
         g.DrawString(text, font2, solidbrush_white, tx, ty)
         'this chunk is for TODAY'S OBSERVATION
@@ -238,60 +236,60 @@ Partial Public Class Histogram
         i = 420
         g.DrawLine(pen_grey64, i + 2, 35, i + 2, 124)
         text = "TODAY'S OBSERVATION"
-        x = g.MeasureString(text, font2).Height
-        y = g.MeasureString(text, font2).Width
-        tx = i - y / 2
+        text_height = g.MeasureString(text, font2).Height
+        text_width = g.MeasureString(text, font2).Width
+        tx = i - text_width / 2
         ty = 30
-        g.FillRectangle(solidbrush_grey64, tx - 3, ty + 2, y + 8, x - 3)
+        g.FillRectangle(solidbrush_grey64, tx - 3, ty + 2, text_width + 8, text_height - 3)
         g.DrawString(text, font2, solidbrush_yellow, tx, ty)
         ' Only today gets the rolling 10, 20 and 30 minute counts. A past day shows its signal
         ' extremes instead.
         If calendrier.ToString("dd/MM/yyyy") = maintenant.ToString("dd/MM/yyyy") Then
             i = 330
             text = "Strike quantity"
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             ' These labels are placed at fixed offsets from i and are not centred, so the measured
             ' sizes do not affect where they go.
             tx = i - 17
             ty = 46
             g.DrawString(text, font2, solidbrush_white, tx, ty)
             text = "-10 min. ="
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 34
             ty = 62
             g.DrawString(text, font2, solidbrush_white, tx, ty)
             text = "-20 min. ="
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 34
             ty = 76
             g.DrawString(text, font2, solidbrush_white, tx, ty)
             text = "-30 min. ="
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 34
             ty = 90
             g.DrawString(text, font2, solidbrush_white, tx, ty)
             text = "Total = "
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 34
             ty = 106
             g.DrawString(text, font2, solidbrush_white, tx, ty)
         Else
             i = 330
             text = "Max. signal strength"
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 34
             ty = 45
             g.DrawString(text, font2, solidbrush_white, tx, ty)
 
             text = "Min. signal strength"
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 32
             ty = 84
             g.DrawString(text, font2, solidbrush_white, tx, ty)
@@ -301,88 +299,88 @@ Partial Public Class Histogram
         If calendrier.ToString("dd/MM/yyyy") = maintenant.ToString("dd/MM/yyyy") Then
             i = 475
             text = "Average"
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 17
             ty = 45
             g.DrawString(text, font2, solidbrush_white, tx, ty)
             text = "St/1H ="
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 29
             ty = 62
             g.DrawString(text, font2, solidbrush_white, tx, ty)
             text = "St/m/1H ="
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 45
             ty = 76
             g.DrawString(text, font2, solidbrush_white, tx, ty)
             text = "St/m/day ="
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 51
             ty = 90
             g.DrawString(text, font2, solidbrush_white, tx, ty)
             text = "Day-1"
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 51
             ty = 106
             g.DrawString(text, font2, solidbrush_white, tx, ty)
             text = "="
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 15
             ty = 106
             g.DrawString(text, font2, solidbrush_white, tx, ty)
         Else
             i = 475
             text = "Average"
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 13
             ty = 46
             g.DrawString(text, font2, solidbrush_white, tx, ty)
             text = "St/H ="
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 22
             ty = 58
             g.DrawString(text, font2, solidbrush_white, tx, ty)
             text = "St/m ="
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 25
             ty = 71
             g.DrawString(text, font2, solidbrush_white, tx, ty)
             text = "Strike quantity"
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 31
             ty = 84
             g.DrawString(text, font2, solidbrush_white, tx, ty)
             text = "Total"
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 51
             ty = 97
             g.DrawString(text, font2, solidbrush_white, tx, ty)
             text = "="
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 15
             ty = 97
             g.DrawString(text, font2, solidbrush_white, tx, ty)
             text = "Day-1"
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 51
             ty = 110
             g.DrawString(text, font2, solidbrush_white, tx, ty)
             text = "="
-            x = g.MeasureString(text, font2).Height
-            y = g.MeasureString(text, font2).Width
+            text_height = g.MeasureString(text, font2).Height
+            text_width = g.MeasureString(text, font2).Width
             tx = i - 15
             ty = 110
             g.DrawString(text, font2, solidbrush_white, tx, ty)
