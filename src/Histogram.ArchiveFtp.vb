@@ -8,14 +8,13 @@ Partial Public Class Histogram
         '*************
         Dim small_font As New Font("MS reference sans serif", 8)
         Dim canvas As New SolidBrush(Color.FromArgb(255, 0, 0, 0))
-        ' black is still the default Color here. stylo is replaced before anything is drawn with
-        ' it, and black is only set from custom_palet at 116.
-        Dim black As Color
-        Dim stylo As New Pen(black, 1)
-        Dim grey_pen_B As New SolidBrush(Color.FromArgb(255, 16, 16, 16))
+        ' sun_line_color is still the default Color here. stylo is replaced before anything is
+        ' drawn with it, and sun_line_color is only set from custom_palet below.
+        Dim sun_line_color As Color
+        Dim stylo As New Pen(sun_line_color, 1)
         Dim Registry_String As String = ""
         ' Only "Type2" selects the shaded daylight band. Any other value, or a missing key, gives
-        ' the plain sunrise and sunset lines at 119 instead.
+        ' the plain sunrise and sunset lines below instead.
         Registry_String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\" & _
                "VB and VBA Program Settings\Histogram", "SunHisto", "")
 
@@ -127,8 +126,8 @@ Partial Public Class Histogram
         g.DrawString("21", small_font, color_pen_B, 491, height_value)
         g.DrawString("22", small_font, color_pen_B, 514, height_value)
         g.DrawString("23", small_font, color_pen_B, 537, height_value)
-        black = custom_palet.GetPixel(4, 5)
-        stylo = New Pen(black, 1)
+        sun_line_color = custom_palet.GetPixel(4, 5)
+        stylo = New Pen(sun_line_color, 1)
         If Registry_String <> "Type2" Then
             g.DrawLine(stylo, sunrise_draw, 0, sunrise_draw, height_value)
             g.DrawLine(stylo, sunset_draw, 0, sunset_draw, height_value)
@@ -138,7 +137,7 @@ Partial Public Class Histogram
         ' This daylight bar along the label row is drawn in both styles.
         g.DrawLine(stylo, sunrise_draw, height_value, sunset_draw, height_value)
         Picture.Image = picture8
-        ' The file is saved before the message at 129 is drawn, so picture5m.bmp holds only the
+        ' The file is saved before the message below is drawn, so picture5m.bmp holds only the
         ' empty grid. The relative name puts it in the current working directory.
         picture8.Save("picture5m.bmp", Imaging.ImageFormat.Bmp)
 
