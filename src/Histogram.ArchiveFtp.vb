@@ -159,7 +159,7 @@ Partial Public Class Histogram
     Sub ftp_file_build()
         Dim short_path As String = path_archive
         short_path = short_path & "\AAA.AAA"
-        Dim ii, path_name, filename, struct_month, date_archive As String
+        Dim script_prefix, day_text, struct_month, date_archive As String
         Dim compt, compt_day As Integer
         FileOpen(1, path_archive + "\AAA.AAA", OpenMode.Output)
         PrintLine(1, "test path")
@@ -201,13 +201,13 @@ Partial Public Class Histogram
             FileClose(1)
         End Try
 
-        ii = "push_m" : path_name = "" : filename = ""
+        script_prefix = "push_m" : day_text = ""
         Dim Year_of_file As String = ""
         Year_of_file = Now.ToString("yyyy")
         ' This writes push_m1.txt to push_m12.txt with unpadded numbers, while the dates inside
         ' use two-digit months.
         For compt = 1 To 12
-            FileOpen(1, ii & compt & ".txt", OpenMode.Output)
+            FileOpen(1, script_prefix & compt & ".txt", OpenMode.Output)
             PrintLine(1, ligne1)
             PrintLine(1, ligne2)
             PrintLine(1, ligne3)
@@ -222,11 +222,11 @@ Partial Public Class Histogram
             ' gives 0305_his.png, or yyyy0305_his.png with the current year when Save_Archive_year
             ' is checked.
             For compt_day = 1 To 31
-                path_name = Mid(compt_day, 1)
+                day_text = Mid(compt_day, 1)
                 If compt_day < 10 Then
-                    path_name = "0" & Mid(compt_day, 1)
+                    day_text = "0" & Mid(compt_day, 1)
                 End If
-                date_archive = struct_month & path_name
+                date_archive = struct_month & day_text
                 If Save_Archive_year.Checked = True Then
                     date_archive = Year_of_file & date_archive
                 End If
@@ -316,15 +316,15 @@ Partial Public Class Histogram
     ''' yesterday's images alone and runs it.
     ''' </summary>
     Sub archive_ftp_thismonth()
-        Dim today As String
-        Dim compt As String
+        Dim month_yesterday As String
+        Dim day_yesterday As String
         Dim struct_month As Integer = Now.ToString("MM")
         Dim compt_day As Integer = Now.ToString("dd")
 
         Dim canvas As New SolidBrush(Color.FromArgb(255, 0, 0, 0))
         Dim font_draw As Font = New Font("MS reference sans serif", 24)
         Dim color_pen_B As New SolidBrush(Color.FromArgb(255, 66, 66, 66))
-        Dim path_name As String = ""
+        Dim day_text As String = ""
         Dim Year_of_file As String = ""
         Year_of_file = Now.ToString("yyyy")
         Dim struct_month_string, date_archive As String
@@ -339,11 +339,11 @@ Partial Public Class Histogram
             g.DrawString("AVAILABLE", font_draw, color_pen_B, 185, 300)
             Picture.Image = picture8
             For compt_day = 1 To 31
-                path_name = Mid(compt_day, 1)
+                day_text = Mid(compt_day, 1)
                 If compt_day < 10 Then
-                    path_name = "0" & Mid(compt_day, 1)
+                    day_text = "0" & Mid(compt_day, 1)
                 End If
-                date_archive = struct_month_string & path_name
+                date_archive = struct_month_string & day_text
                 If Save_Archive_year.Checked = True Then
                     date_archive = Year_of_file & date_archive
                 End If
@@ -367,16 +367,16 @@ Partial Public Class Histogram
             ' This branch never runs on the 1st, so yesterday always falls in the current month
             ' and year. Val drops the leading zero (e.g. "03" becomes 3) and the two Ifs below pad
             ' it back.
-            today = Val(DateAdd("d", -1, Now).ToString("MM"))
-            compt = Val(DateAdd("d", -1, Now).ToString("dd"))
+            month_yesterday = Val(DateAdd("d", -1, Now).ToString("MM"))
+            day_yesterday = Val(DateAdd("d", -1, Now).ToString("dd"))
             Dim Year_of_file_d_1 As String = Val(DateAdd("d", -1, Now).ToString("yyyy"))
-            If compt < 10 Then
-                compt = "0" & Mid(compt, 1)
+            If day_yesterday < 10 Then
+                day_yesterday = "0" & Mid(day_yesterday, 1)
             End If
-            If today < 10 Then
-                today = "0" & Mid(today, 1)
+            If month_yesterday < 10 Then
+                month_yesterday = "0" & Mid(month_yesterday, 1)
             End If
-            date_archive = today & compt
+            date_archive = month_yesterday & day_yesterday
             If Save_Archive_year.Checked = True Then
                 date_archive = Year_of_file_d_1 & date_archive
             End If
