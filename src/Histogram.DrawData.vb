@@ -19,7 +19,6 @@ Partial Public Class Histogram
         Dim pc_draw_graph_100 As Color
 
 
-        Dim drawer_mico_power As New Pen(Color.FromArgb(255, 255, 0, 0), 1)
         Dim pc_draw_graph As New Pen(pc_draw_graph_100, 1)
         Dim pc_draw_rectangle As New SolidBrush(Color.FromArgb(255, 0, 0, 132))
         Dim texte As String
@@ -81,7 +80,7 @@ Partial Public Class Histogram
                 draw_picture8.DrawLine(pc_draw_graph, x_position + 2, y_position, x_position + 2, 519)
             Next
 
-            texte = Val(v_courbe)
+            texte = v_courbe
 
             texte_height = draw_picture8.MeasureString(texte, pc_draw_small_font).Height
             texte_width = draw_picture8.MeasureString(texte, pc_draw_small_font).Width
@@ -89,18 +88,18 @@ Partial Public Class Histogram
             ' apart, a quarter of the 200 px bar height.
             draw_picture8.FillRectangle(pc_draw_rectangle, 501, 315, texte_width + 2, 11)
             draw_picture8.DrawString(texte, pc_draw_small_font, pc_blanc, 500, 314)
-            texte = Val(temp_val)
+            texte = temp_val
             texte_height = draw_picture8.MeasureString(texte, pc_draw_small_font).Height
             texte_width = draw_picture8.MeasureString(texte, pc_draw_small_font).Width
             draw_picture8.FillRectangle(pc_draw_rectangle, 501, 365, texte_width + 2, 11)
             draw_picture8.DrawString(texte, pc_draw_small_font, pc_blanc, 500, 364)
-            texte = Val(temp_30_step)
+            texte = temp_30_step
             texte_height = draw_picture8.MeasureString(texte, pc_draw_small_font).Height
             texte_width = draw_picture8.MeasureString(texte, pc_draw_small_font).Width
             draw_picture8.FillRectangle(pc_draw_rectangle, 501, 415, texte_width + 2, 11)
             draw_picture8.DrawString(texte, pc_draw_small_font, pc_blanc, 500, 414)
 
-            texte = Val(temp_minimum)
+            texte = temp_minimum
 
             texte_height = draw_picture8.MeasureString(texte, pc_draw_small_font).Height
             texte_width = draw_picture8.MeasureString(texte, pc_draw_small_font).Width
@@ -428,23 +427,23 @@ Partial Public Class Histogram
         Next
 
         If (temp_maxima <> 0) Then
-            texte = Val(v_courbe)
+            texte = v_courbe
             texte_height = draw_picture8.MeasureString(texte, pc_draw_small_font).Height
             texte_width = draw_picture8.MeasureString(texte, pc_draw_small_font).Width
             draw_picture8.FillRectangle(pc_draw_rectangle, 501, 140, texte_width + 2, 11)
             draw_picture8.DrawString(texte, pc_draw_small_font, pc_blanc, 500, 139)
-            texte = Val(temp_val)
+            texte = temp_val
             texte_height = draw_picture8.MeasureString(texte, pc_draw_small_font).Height
             texte_width = draw_picture8.MeasureString(texte, pc_draw_small_font).Width
             draw_picture8.FillRectangle(pc_draw_rectangle, 501, 165, texte_width + 2, 11)
             draw_picture8.DrawString(texte, pc_draw_small_font, pc_blanc, 500, 164)
-            texte = Val(temp_30_step)
+            texte = temp_30_step
             texte_height = draw_picture8.MeasureString(texte, pc_draw_small_font).Height
             texte_width = draw_picture8.MeasureString(texte, pc_draw_small_font).Width
             draw_picture8.FillRectangle(pc_draw_rectangle, 501, 190, texte_width + 2, 11)
             draw_picture8.DrawString(texte, pc_draw_small_font, pc_blanc, 500, 189)
 
-            texte = Val(temp_minimum)
+            texte = temp_minimum
             texte_height = draw_picture8.MeasureString(texte, pc_draw_small_font).Height
             texte_width = draw_picture8.MeasureString(texte, pc_draw_small_font).Width
             draw_picture8.FillRectangle(pc_draw_rectangle, 501, 215, texte_width + 2, 11)
