@@ -10,22 +10,21 @@ Public Class DynDns_Setup
     ''' Reloads every field from the registry, so calling it from Refresh discards unsaved edits.
     ''' </summary>
     Sub default_value()
-        Dim registryvalue1 As String = ""
         Me.TX_Account.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\VB and VBA Program Settings\Histogram", "DnsAccount", "")
         Me.TX_Password.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\VB and VBA Program Settings\Histogram", "DnsPassword", "")
         Me.TX_HostName.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\VB and VBA Program Settings\Histogram", "DnsHostName", "")
         Me.Lab_Last_IP_Update.Text = "Last IP Update = " & My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\VB and VBA Program Settings\Histogram", "DnsCurrentIP", "")
         Me.Lab_LastUpdate.Text = "Last Update = " & My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\VB and VBA Program Settings\Histogram", "DnsDateUpdate", "")
-        Dim StartupDate As DateTime
+        Dim LastUpdateDate As DateTime
         ' Position 15 skips the 14-character "Last Update = " prefix, so that label text and this
         ' offset must change together. CDate throws if the stored date is missing or cannot be
         ' read as a date.
-        StartupDate = CDate(Mid(Me.Lab_LastUpdate.Text, 15))
-        Dim Date30 As DateTime
+        LastUpdateDate = CDate(Mid(Me.Lab_LastUpdate.Text, 15))
+        Dim NextUpdateDate As DateTime
         ' The next due date is 29 days after the last update, e.g. a last update of 1 March shows
         ' 30 March.
-        Date30 = StartupDate.AddDays(29)
-        Me.Lab_NextUpdate.Text = "Next Update = " & Date30
+        NextUpdateDate = LastUpdateDate.AddDays(29)
+        Me.Lab_NextUpdate.Text = "Next Update = " & NextUpdateDate
         Me.Ch_Log.Text = "Log active = " & My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\VB and VBA Program Settings\Histogram", "DnsLog", "")
         ' Only the exact value "Off" clears the box, and a missing value checks it.
         If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\VB and VBA Program Settings\Histogram", "DnsLog", "") = "Off" Then
