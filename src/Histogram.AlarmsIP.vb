@@ -208,7 +208,7 @@ Partial Public Class Histogram
     Public Sub check_ip_action()
 
         Dim ipactual, ipold As String
-        Dim yes_no As Boolean
+        Dim exist As Boolean
 
         Txt_ip_status.Text = "IP check in progress"
         Txt_ip_status.Refresh()
@@ -218,8 +218,8 @@ Partial Public Class Histogram
         IP_ask(ipactual)
         ' ip_now.txt is missing on the first run. ipold then stays "", and the first good IP
         ' counts as a change.
-        yes_no = My.Computer.FileSystem.FileExists("ip_now.txt")
-        If yes_no Then
+        exist = My.Computer.FileSystem.FileExists("ip_now.txt")
+        If exist Then
             FileOpen(1, "ip_now.txt", OpenMode.Input)
             Input(1, ipold)
             FileClose(1)

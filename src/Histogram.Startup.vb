@@ -100,25 +100,25 @@ Partial Public Class Histogram
             IP_range3.Text = ""
             IP_range2.Text = ""
             IP_range1.Text = ""
-            Dim tmp As Integer = 0
+            Dim dot_count As Integer = 0
 
             Dim i As Integer
             For i = 1 To 15
 
                 If Mid(last_ip, i, 1) = "." Then
-                    tmp = tmp + 1
+                    dot_count = dot_count + 1
                     GoTo skip
 
                 End If
 
-                If tmp = 0 And Mid(last_ip, i, 1) <> " " Then
+                If dot_count = 0 And Mid(last_ip, i, 1) <> " " Then
 
                     IP_range4.Text = IP_range4.Text & Mid(last_ip, i, 1)
 
                 End If
 
 
-                If tmp = 1 And Mid(last_ip, i, 1) <> " " Then
+                If dot_count = 1 And Mid(last_ip, i, 1) <> " " Then
 
                     IP_range3.Text = IP_range3.Text & Mid(last_ip, i, 1)
 
@@ -126,14 +126,14 @@ Partial Public Class Histogram
 
 
 
-                If tmp = 2 And Mid(last_ip, i, 1) <> " " Then
+                If dot_count = 2 And Mid(last_ip, i, 1) <> " " Then
 
                     IP_range2.Text = IP_range2.Text & Mid(last_ip, i, 1)
 
                 End If
 
 
-                If tmp = 3 And Mid(last_ip, i, 1) <> " " Then
+                If dot_count = 3 And Mid(last_ip, i, 1) <> " " Then
 
                     IP_range1.Text = IP_range1.Text & Mid(last_ip, i, 1)
 
@@ -304,17 +304,17 @@ skip:
                 myKey.SetValue("DnsLog", "Off")
             End If
 
-            Dim vv As String = ""
+            Dim current_ip As String = ""
             If IP_checkHours.Checked Then
-                vv = IP_range4.Text & "." & IP_range3.Text & "." & IP_range2.Text & "." & IP_range1.Text
-                If vv = "255.255.255.255" Then
-                    IP_ask(vv)
+                current_ip = IP_range4.Text & "." & IP_range3.Text & "." & IP_range2.Text & "." & IP_range1.Text
+                If current_ip = "255.255.255.255" Then
+                    IP_ask(current_ip)
                 End If
             Else
-                IP_ask(vv)
+                IP_ask(current_ip)
             End If
-            If vv = "*no connection*" Then vv = "255.255.255.255"
-            myKey.SetValue("DnsCurrentIP", vv)
+            If current_ip = "*no connection*" Then current_ip = "255.255.255.255"
+            myKey.SetValue("DnsCurrentIP", current_ip)
         End If
 
         ' This runs on every call, outside the first-run block, so SunHisto is added even where
